@@ -91,7 +91,7 @@ err_display1:
         FileWriter.Write(strFileText)
         FileWriter.Close()
         MessageBox.Show("Preferences changed!" & vbCrLf & vbCrLf & "Please restart program", "Gallalia " & gallalia_main.version, _
-                        vbOKOnly, MessageBoxIcon.Information)
+                        MessageBoxButtons.OK, MessageBoxIcon.Information)
         Me.Close()
         gallalia_main.Close()
 
@@ -99,12 +99,12 @@ err_display1:
 
 err_display1:
         MessageBox.Show("Data entry error!", "Gallalia " & gallalia_main.version, _
-                 vbOKOnly, MessageBoxIcon.Warning)
+                 MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Exit Sub
 
 err_display2:
         MessageBox.Show("Preferences file error!", "Gallalia " & gallalia_main.version, _
-                        vbOKOnly, MessageBoxIcon.Warning)
+                        MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
     End Sub
 

@@ -1,0 +1,69 @@
+Imports System.IO
+
+Public Class gallalia_main
+
+    Public version As String = "2021"
+    Public build As String = "build 1"
+    Public unidades As String = "MKS"
+    Public tema As Integer = 32
+    Public reqcode As String = ""
+    Public usercode As String = ""
+    ' Stands in for the missing activation: how an activation code is made is not in these
+    ' files, so no key matches it and About shows "Trial version!" whatever key is saved.
+    Public actcode As String = "Error_lic_01!"
+
+    Private Sub Gallalia_main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+
+        ' The request code identifies this machine for the licence request.
+        reqcode = Hex((Environment.MachineName & Environment.UserName).GetHashCode)
+
+        ' A missing preferences or licence file leaves the defaults (MKS, theme 32, no key).
+        On Error Resume Next
+
+        Dim kfile As String = Application.StartupPath & "\Resources\" & "license.lic"
+        If File.Exists(kfile) Then usercode = File.ReadAllText(kfile)
+
+        ' preferences.par holds the units code, then the theme code, as preferences.vb writes it.
+        Dim pfile As String = Application.StartupPath & "\Resources\preferences.par"
+        If Not File.Exists(pfile) Then Exit Sub
+        Dim strFileText As String = File.ReadAllText(pfile)
+        strFileText = Replace(strFileText, Chr(13), Chr(10))
+        strFileText = Replace(strFileText, Chr(10) & Chr(10), Chr(10))
+        Dim words() As String = Split(strFileText, Chr(10))
+        unidades = words(0)
+        tema = CInt(words(1))
+
+    End Sub
+
+    ''' <summary>
+    ''' Shows a tool form inside the main window, in place of the one shown before.
+    ''' </summary>
+    Private Sub Mostrar(ByVal herramienta As Form)
+        For Each anterior As Form In panel_main.Controls.OfType(Of Form).ToArray
+            If anterior IsNot herramienta Then anterior.Close()
+        Next
+        herramienta.TopLevel = False
+        herramienta.Dock = DockStyle.Fill
+        panel_main.Controls.Add(herramienta)
+        herramienta.Show()
+    End Sub
+
+    Private Sub Menupreferences_Click(sender As Object, e As EventArgs) Handles menupreferences.Click
+        Using dialogo As New preferences
+            dialogo.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub Menulicense_Click(sender As Object, e As EventArgs) Handles menulicense.Click
+        Using dialogo As New licmanager
+            dialogo.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub Menuabout_Click(sender As Object, e As EventArgs) Handles menuabout.Click
+        Using dialogo As New about
+            dialogo.ShowDialog(Me)
+        End Using
+    End Sub
+
+End Class

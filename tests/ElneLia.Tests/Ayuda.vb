@@ -1,0 +1,56 @@
+Imports System.Reflection
+
+''' <summary>
+''' Steps the tests share: the main window as the program runs it, message boxes closed and read,
+''' data files put back as they were.
+''' </summary>
+Public Module Ayuda
+
+    ''' <summary>The main window that every form reaches as gallalia_main.</summary>
+    Public ReadOnly Property Principal As gallalia_main
+        Get
+            Return Global.ElneLia.My.MyProject.Forms.gallalia_main
+        End Get
+    End Property
+
+    Public Function Archivo(nombre As String) As String
+        Return Path.Combine(Application.StartupPath, "Resources", nombre)
+    End Function
+
+    ''' <summary>
+    ''' Runs the action while a timer closes each message box it opens; returns their texts.
+    ''' </summary>
+    Public Function Mensajes(accion As Action) As List(Of String)
+        Dim textos As New List(Of String)
+        Dim reloj As New Timer With {.Interval = 50}
+        AddHandler reloj.Tick,
+            Sub()
+                For Each caja As Form In Application.OpenForms.Cast(Of Form).ToArray
+                    Dim campo = caja.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                    If campo IsNot Nothing Then
+                        textos.Add(campo.GetValue(caja))
+                        caja.Close()
+                    End If
+                Next
+            End Sub
+        reloj.Start()
+        Try
+            accion()
+        Finally
+            reloj.Dispose()
+        End Try
+        Return textos
+    End Function
+
+    ''' <summary>Runs the action and then puts the data file back as it was.</summary>
+    Public Sub ConArchivo(nombre As String, accion As Action)
+        Dim ruta = Archivo(nombre)
+        Dim antes As Byte() = If(File.Exists(ruta), File.ReadAllBytes(ruta), Nothing)
+        Try
+            accion()
+        Finally
+            If antes Is Nothing Then File.Delete(ruta) Else File.WriteAllBytes(ruta, antes)
+        End Try
+    End Sub
+
+End Module

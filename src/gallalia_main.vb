@@ -48,6 +48,12 @@ Public Class gallalia_main
         herramienta.Show()
     End Sub
 
+    Private Sub Menusoildb_Click(sender As Object, e As EventArgs) Handles menusoildb.Click
+        Using dialogo As New soildb
+            dialogo.ShowDialog(Me)
+        End Using
+    End Sub
+
     Private Sub Menupreferences_Click(sender As Object, e As EventArgs) Handles menupreferences.Click
         Using dialogo As New preferences
             dialogo.ShowDialog(Me)

@@ -24,6 +24,7 @@ Partial Class gallalia_main
     Private Sub InitializeComponent()
         Me.menu_main = New System.Windows.Forms.MenuStrip()
         Me.menutools = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menupropiedades = New System.Windows.Forms.ToolStripMenuItem()
         Me.menusoildb = New System.Windows.Forms.ToolStripMenuItem()
         Me.menuhelp = New System.Windows.Forms.ToolStripMenuItem()
         Me.menupreferences = New System.Windows.Forms.ToolStripMenuItem()
@@ -43,9 +44,14 @@ Partial Class gallalia_main
         '
         'menutools
         '
-        Me.menutools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.menusoildb})
+        Me.menutools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.menupropiedades, Me.menusoildb})
         Me.menutools.Name = "menutools"
         Me.menutools.Text = "Tools"
+        '
+        'menupropiedades
+        '
+        Me.menupropiedades.Name = "menupropiedades"
+        Me.menupropiedades.Text = "Section properties"
         '
         'menusoildb
         '
@@ -101,6 +107,7 @@ Partial Class gallalia_main
     End Sub
     Friend WithEvents menu_main As System.Windows.Forms.MenuStrip
     Friend WithEvents menutools As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menupropiedades As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menusoildb As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menuhelp As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menupreferences As System.Windows.Forms.ToolStripMenuItem

@@ -48,6 +48,10 @@ Public Class gallalia_main
         herramienta.Show()
     End Sub
 
+    Private Sub Menupropiedades_Click(sender As Object, e As EventArgs) Handles menupropiedades.Click
+        Mostrar(propiedadesD_801)
+    End Sub
+
     Private Sub Menusoildb_Click(sender As Object, e As EventArgs) Handles menusoildb.Click
         Using dialogo As New soildb
             dialogo.ShowDialog(Me)

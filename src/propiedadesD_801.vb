@@ -499,9 +499,9 @@ Public Class propiedadesD_801
         ElseIf secc_801 = 9 Then
             Call subrutinas_800.Prop_secc_9(b1, b2, b3, h, tf1, tf2, tw, Ax, Ay, Az, J, Iy, Iz, ry, rz, Yct, Ycb, Zct, Zcb, Sy_u, Sy_l, Sz, Wxy, Wxz, Zy, Zz, Cw)
         ElseIf secc_801 = 101 Then
-            ' Only section 101 passes delta and te. Its routine has no Cw argument, so Cw stays 0
-            ' for this section.
-            Call subrutinas_800.Prop_secc_101(b1, b2, b3, h, tf1, tf2, tw, delta, te, Ax, Ay, Az, J, Iy, Iz, ry, rz, Yct, Ycb, Zct, Zcb, Sy_u, Sy_l, Sz, Wxy, Wxz, Zy, Zz)
+            ' Only section 101 passes delta and te. Its routine has no Zy, Zz or Cw arguments, so
+            ' they stay 0 for this section.
+            Call subrutinas_800.Prop_secc_101(b1, b2, b3, h, tf1, tf2, tw, delta, te, Ax, Ay, Az, J, Iy, Iz, ry, rz, Yct, Ycb, Zct, Zcb, Sy_u, Sy_l, Sz, Wxy, Wxz)
         Else
         End If
 

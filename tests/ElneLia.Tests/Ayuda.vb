@@ -13,6 +13,13 @@ Public Module Ayuda
         End Get
     End Property
 
+    ''' <summary>Shows the main window, clicks the menu entry and returns the tool it shows.</summary>
+    Public Function Abrir(entrada As Func(Of gallalia_main, ToolStripMenuItem)) As Form
+        Principal.Show()
+        entrada(Principal).PerformClick()
+        Return Principal.panel_main.Controls.OfType(Of Form).Single
+    End Function
+
     Public Function Archivo(nombre As String) As String
         Return Path.Combine(Application.StartupPath, "Resources", nombre)
     End Function

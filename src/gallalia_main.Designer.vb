@@ -25,6 +25,7 @@ Partial Class gallalia_main
         Me.menu_main = New System.Windows.Forms.MenuStrip()
         Me.menutools = New System.Windows.Forms.ToolStripMenuItem()
         Me.menupropiedades = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menuempujes = New System.Windows.Forms.ToolStripMenuItem()
         Me.menusoildb = New System.Windows.Forms.ToolStripMenuItem()
         Me.menuhelp = New System.Windows.Forms.ToolStripMenuItem()
         Me.menupreferences = New System.Windows.Forms.ToolStripMenuItem()
@@ -44,7 +45,7 @@ Partial Class gallalia_main
         '
         'menutools
         '
-        Me.menutools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.menupropiedades, Me.menusoildb})
+        Me.menutools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.menupropiedades, Me.menuempujes, Me.menusoildb})
         Me.menutools.Name = "menutools"
         Me.menutools.Text = "Tools"
         '
@@ -52,6 +53,11 @@ Partial Class gallalia_main
         '
         Me.menupropiedades.Name = "menupropiedades"
         Me.menupropiedades.Text = "Section properties"
+        '
+        'menuempujes
+        '
+        Me.menuempujes.Name = "menuempujes"
+        Me.menuempujes.Text = "Earth pressures"
         '
         'menusoildb
         '
@@ -108,6 +114,7 @@ Partial Class gallalia_main
     Friend WithEvents menu_main As System.Windows.Forms.MenuStrip
     Friend WithEvents menutools As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menupropiedades As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menuempujes As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menusoildb As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menuhelp As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menupreferences As System.Windows.Forms.ToolStripMenuItem

@@ -52,6 +52,10 @@ Public Class gallalia_main
         Mostrar(propiedadesD_801)
     End Sub
 
+    Private Sub Menuempujes_Click(sender As Object, e As EventArgs) Handles menuempujes.Click
+        Mostrar(empujesD_803)
+    End Sub
+
     Private Sub Menusoildb_Click(sender As Object, e As EventArgs) Handles menusoildb.Click
         Using dialogo As New soildb
             dialogo.ShowDialog(Me)

@@ -17,6 +17,23 @@ Namespace C1.Win.C1Chart
         DashDot2
     End Enum
 
+    Public Enum AttachMethodEnum
+        DataCoordinate
+    End Enum
+
+    Public Enum BorderStyleEnum
+        None
+        NullBars
+    End Enum
+
+    Public Enum LabelCompassEnum
+        SouthWest
+    End Enum
+
+    Public Enum CoordinateFocusEnum
+        XandYCoord
+    End Enum
+
     Public Enum SymbolShapeEnum
         None
         Box
@@ -37,6 +54,7 @@ Namespace C1.Win.C1Chart
         Public ReadOnly Property ChartGroups As ChartGroup()
         Public ReadOnly Property ChartArea As New Area
         Public ReadOnly Property Footer As New Title
+        Public ReadOnly Property ChartLabels As New ChartLabels
         Public Property PropBag As String
 
         ''' <summary>Puts the chart's picture on the clipboard.</summary>
@@ -123,8 +141,26 @@ Namespace C1.Win.C1Chart
                         End Using
                     Next
                 Next
+
+                ' Each label below and to the left of its data point, joined to it by a line.
+                For Each etiqueta In ChartLabels.LabelsCollection.Where(Function(l) l.Visible)
+                    Dim punto = Pixel(etiqueta.AttachMethodData.X, etiqueta.AttachMethodData.Y)
+                    Dim tamano = g.MeasureString(etiqueta.Text, Font)
+                    Dim caja As New RectangleF(punto.X - tamano.Width - etiqueta.Offset, punto.Y + etiqueta.Offset, tamano.Width, tamano.Height)
+                    If etiqueta.Connected Then g.DrawLine(eje, punto, New PointF(caja.Right, caja.Top))
+                    Using fondo As New SolidBrush(etiqueta.Style.BackColor), letra As New SolidBrush(etiqueta.Style.ForeColor)
+                        g.FillRectangle(fondo, caja)
+                        g.DrawString(etiqueta.Text, Font, letra, caja.Location)
+                    End Using
+                Next
             End Using
             MyBase.OnPaint(e)
+        End Sub
+
+        ' The form's MouseMove handler may change the footer: draw it again.
+        Protected Overrides Sub OnMouseMove(e As MouseEventArgs)
+            MyBase.OnMouseMove(e)
+            Invalidate()
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -146,6 +182,29 @@ Namespace C1.Win.C1Chart
 
         Public ReadOnly Property ChartData As ChartData
         Public Property ChartType As Chart2DTypeEnum
+
+        ''' <summary>
+        ''' Finds the point of this group nearest to the pixel (x, y): its series, its index and
+        ''' its distance in pixels. False where the group has no point.
+        ''' </summary>
+        Public Function CoordToDataIndex(x As Integer, y As Integer, focus As CoordinateFocusEnum, ByRef series As Integer, ByRef point As Integer, ByRef distance As Integer) As Boolean
+            Dim mejor As Double = Double.MaxValue
+            For s = 0 To ChartData.SeriesList.Count - 1
+                Dim serie = ChartData.SeriesList(s)
+                For p = 0 To Math.Min(serie.X.valores.Count, serie.Y.valores.Count) - 1
+                    Dim pixel = chart.Pixel(serie.X(p), serie.Y(p))
+                    Dim d = Math.Sqrt((pixel.X - x) ^ 2 + (pixel.Y - y) ^ 2)
+                    If d < mejor Then
+                        mejor = d
+                        series = s
+                        point = p
+                    End If
+                Next
+            Next
+            If mejor = Double.MaxValue Then Return False
+            distance = CInt(mejor)
+            Return True
+        End Function
 
     End Class
 
@@ -253,6 +312,48 @@ Namespace C1.Win.C1Chart
         Public Property AutoMin As Boolean = True
         Public Property AutoMax As Boolean = True
         Public Property Visible As Boolean = True
+    End Class
+
+    Public Class ChartLabels
+        Public ReadOnly Property LabelsCollection As New LabelsCollection
+    End Class
+
+    Public Class LabelsCollection
+        Inherits List(Of Label)
+
+        Public Function AddNewLabel() As Label
+            Dim etiqueta As New Label
+            Add(etiqueta)
+            Return etiqueta
+        End Function
+    End Class
+
+    Public Class Label
+        Public Property Text As String = ""
+        Public Property AttachMethod As AttachMethodEnum
+        Public ReadOnly Property AttachMethodData As New AttachMethodData
+        Public Property Offset As Integer
+        Public Property Connected As Boolean
+        Public ReadOnly Property Style As New LabelStyle
+        Public Property Visible As Boolean
+        Public Property Compass As LabelCompassEnum
+    End Class
+
+    ''' <summary>The data point a label is attached to.</summary>
+    Public Class AttachMethodData
+        Public Property GroupIndex As Integer
+        Public Property X As Double
+        Public Property Y As Double
+    End Class
+
+    Public Class LabelStyle
+        Public Property ForeColor As Color = Color.Black
+        Public Property BackColor As Color = Color.White
+        Public ReadOnly Property Border As New LabelBorder
+    End Class
+
+    Public Class LabelBorder
+        Public Property BorderStyle As BorderStyleEnum
     End Class
 
     Public Class Title

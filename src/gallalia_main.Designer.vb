@@ -26,6 +26,7 @@ Partial Class gallalia_main
         Me.menutools = New System.Windows.Forms.ToolStripMenuItem()
         Me.menupropiedades = New System.Windows.Forms.ToolStripMenuItem()
         Me.menuempujes = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menudistcargas = New System.Windows.Forms.ToolStripMenuItem()
         Me.menusoildb = New System.Windows.Forms.ToolStripMenuItem()
         Me.menuhelp = New System.Windows.Forms.ToolStripMenuItem()
         Me.menupreferences = New System.Windows.Forms.ToolStripMenuItem()
@@ -45,7 +46,7 @@ Partial Class gallalia_main
         '
         'menutools
         '
-        Me.menutools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.menupropiedades, Me.menuempujes, Me.menusoildb})
+        Me.menutools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.menupropiedades, Me.menuempujes, Me.menudistcargas, Me.menusoildb})
         Me.menutools.Name = "menutools"
         Me.menutools.Text = "Tools"
         '
@@ -58,6 +59,11 @@ Partial Class gallalia_main
         '
         Me.menuempujes.Name = "menuempujes"
         Me.menuempujes.Text = "Earth pressures"
+        '
+        'menudistcargas
+        '
+        Me.menudistcargas.Name = "menudistcargas"
+        Me.menudistcargas.Text = "Load distribution"
         '
         'menusoildb
         '
@@ -115,6 +121,7 @@ Partial Class gallalia_main
     Friend WithEvents menutools As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menupropiedades As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menuempujes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menudistcargas As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menusoildb As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menuhelp As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menupreferences As System.Windows.Forms.ToolStripMenuItem

@@ -56,6 +56,10 @@ Public Class gallalia_main
         Mostrar(empujesD_803)
     End Sub
 
+    Private Sub Menudistcargas_Click(sender As Object, e As EventArgs) Handles menudistcargas.Click
+        Mostrar(distcargasD_804)
+    End Sub
+
     Private Sub Menusoildb_Click(sender As Object, e As EventArgs) Handles menusoildb.Click
         Using dialogo As New soildb
             dialogo.ShowDialog(Me)

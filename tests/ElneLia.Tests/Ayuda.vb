@@ -1,5 +1,26 @@
 Imports System.Reflection
 
+<Assembly: AssemblyFixture(GetType(ElneLia.Tests.Cierre))>
+
+''' <summary>
+''' After the last test, closes the windows and runs the finalizers of the controls while the
+''' display is still open: under Mono they fail once it is gone. It also starts the timers' thread,
+''' which the runner's last worker would otherwise start while Mono exits, and fail.
+''' </summary>
+Public Class Cierre
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each ventana As Form In Application.OpenForms.Cast(Of Form).ToArray
+            ventana.Dispose()
+        Next
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        Task.Delay(1).Wait()
+    End Sub
+
+End Class
+
 ''' <summary>
 ''' Steps the tests share: the main window as the program runs it, message boxes closed and read,
 ''' data files put back as they were.
@@ -19,6 +40,14 @@ Public Module Ayuda
         entrada(Principal).PerformClick()
         Return Principal.panel_main.Controls.OfType(Of Form).Single
     End Function
+
+    ''' <summary>Clicks a row of a grid as the user does, mouse down and click.</summary>
+    Public Sub Pulsar(grid As Control, fila As Integer)
+        Dim y As Integer = fila * 19 + 5
+        For Each paso In {("OnMouseDown", CObj(New MouseEventArgs(MouseButtons.Left, 1, 40, y, 0))), ("OnClick", CObj(EventArgs.Empty))}
+            grid.GetType.GetMethod(paso.Item1, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {paso.Item2})
+        Next
+    End Sub
 
     Public Function Archivo(nombre As String) As String
         Return Path.Combine(Application.StartupPath, "Resources", nombre)

@@ -1,0 +1,56 @@
+''' <summary>Load distribution over the beams of a 200 cm deck.</summary>
+Public Class DistcargasTests
+
+    Private Shared Sub Agregar(boton As Button, caja As TextBox, valor As String, Optional caja2 As TextBox = Nothing, Optional valor2 As String = "")
+        caja.Text = valor
+        If caja2 IsNot Nothing Then caja2.Text = valor2
+        boton.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub EachBeamTakesItsShareOfTheLoads()
+        Dim herramienta As distcargasD_804 = Abrir(Function(m) m.menudistcargas)
+        herramienta.txta_804.Text = "200"
+        For Each x In {"50", "100", "150"}
+            Agregar(herramienta.btnadd_804, herramienta.txtx_804, x)
+        Next
+        Agregar(herramienta.btnadd2_804, herramienta.txtp_804, "9", herramienta.txte_804, "150")
+        Agregar(herramienta.btnadd2_804, herramienta.txtp_804, "6", herramienta.txte_804, "50")
+        herramienta.btncalc_804.PerformClick()
+        ' R = Σ P/n·(1 + (e - A/2)(X - A/2)·n/Σ(X - A/2)²), Σ = 5000: P = 9 at 150 gives -1.5, 3, 7.5;
+        ' P = 6 at 50 gives 5, 2, -1.
+        Assert.Contains("3.500, 5.000, 6.500, ", herramienta.txtres_804.Text)
+        Assert.Contains("Sum of reactions Ri [T] = 15.000", herramienta.txtres_804.Text)
+    End Sub
+
+    <Fact>
+    Public Sub BeamsAndLoadsAreEditedAndDeletedAndAnEmptyPositionAddsNothing()
+        Dim herramienta As distcargasD_804 = Abrir(Function(m) m.menudistcargas)
+        herramienta.btnclt_804.PerformClick()
+        herramienta.btnclt2_804.PerformClick()
+        For Each x In {"50", "100", "150"}
+            Agregar(herramienta.btnadd_804, herramienta.txtx_804, x)
+        Next
+        Agregar(herramienta.btnadd_804, herramienta.txtx_804, "")
+        Assert.Equal(Color.Red, herramienta.txtx_804.BackColor)
+        Assert.Equal(5, herramienta.grid1_804.Rows.Count)
+
+        Pulsar(herramienta.grid1_804, 3)
+        Assert.Equal("150", herramienta.txtx_804.Text)
+        Agregar(herramienta.btnedit_804, herramienta.txtx_804, "180")
+        Pulsar(herramienta.grid1_804, 1)
+        herramienta.btndel_804.PerformClick()
+        Assert.Equal(4, herramienta.grid1_804.Rows.Count)
+        Assert.Equal({100.0, 180.0}, {herramienta.grid1_804(1, 1), herramienta.grid1_804(2, 1)})
+
+        Agregar(herramienta.btnadd2_804, herramienta.txtp_804, "9", herramienta.txte_804, "150")
+        Agregar(herramienta.btnadd2_804, herramienta.txtp_804, "6", herramienta.txte_804, "50")
+        Pulsar(herramienta.grid2_804, 2)
+        Agregar(herramienta.btnedit2_804, herramienta.txtp_804, "4", herramienta.txte_804, "60")
+        Pulsar(herramienta.grid2_804, 1)
+        herramienta.btndel2_804.PerformClick()
+        Assert.Equal(3, herramienta.grid2_804.Rows.Count)
+        Assert.Equal({4.0, 60.0}, {herramienta.grid2_804(1, 1), herramienta.grid2_804(1, 2)})
+    End Sub
+
+End Class

@@ -27,6 +27,7 @@ Partial Class gallalia_main
         Me.menupropiedades = New System.Windows.Forms.ToolStripMenuItem()
         Me.menuempujes = New System.Windows.Forms.ToolStripMenuItem()
         Me.menudistcargas = New System.Windows.Forms.ToolStripMenuItem()
+        Me.menumovil = New System.Windows.Forms.ToolStripMenuItem()
         Me.menusoildb = New System.Windows.Forms.ToolStripMenuItem()
         Me.menuhelp = New System.Windows.Forms.ToolStripMenuItem()
         Me.menupreferences = New System.Windows.Forms.ToolStripMenuItem()
@@ -46,7 +47,7 @@ Partial Class gallalia_main
         '
         'menutools
         '
-        Me.menutools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.menupropiedades, Me.menuempujes, Me.menudistcargas, Me.menusoildb})
+        Me.menutools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.menupropiedades, Me.menuempujes, Me.menudistcargas, Me.menumovil, Me.menusoildb})
         Me.menutools.Name = "menutools"
         Me.menutools.Text = "Tools"
         '
@@ -64,6 +65,11 @@ Partial Class gallalia_main
         '
         Me.menudistcargas.Name = "menudistcargas"
         Me.menudistcargas.Text = "Load distribution"
+        '
+        'menumovil
+        '
+        Me.menumovil.Name = "menumovil"
+        Me.menumovil.Text = "Vehicle loads"
         '
         'menusoildb
         '
@@ -122,6 +128,7 @@ Partial Class gallalia_main
     Friend WithEvents menupropiedades As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menuempujes As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menudistcargas As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menumovil As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menusoildb As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menuhelp As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents menupreferences As System.Windows.Forms.ToolStripMenuItem

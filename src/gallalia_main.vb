@@ -60,6 +60,10 @@ Public Class gallalia_main
         Mostrar(distcargasD_804)
     End Sub
 
+    Private Sub Menumovil_Click(sender As Object, e As EventArgs) Handles menumovil.Click
+        Mostrar(movilD_805)
+    End Sub
+
     Private Sub Menusoildb_Click(sender As Object, e As EventArgs) Handles menusoildb.Click
         Using dialogo As New soildb
             dialogo.ShowDialog(Me)

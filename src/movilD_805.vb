@@ -852,9 +852,8 @@ del_805:
             cadena = cadena & vbCrLf
             fichero_805.Write(cadena)
             fichero_805.Close()
-            ' If the index changes, the type handler runs and reloads the vehicle list from the
-            ' rewritten file.
-            combotipo_805.SelectedIndex = 0
+            ' The type handler reloads the vehicle list of the current type from the rewritten file.
+            Combotipo_805_SelectedIndexChanged(combotipo_805, EventArgs.Empty)
             MessageBox.Show("Data successfully deleted!", "Gallalia " & gallalia_main.version, MessageBoxButtons.OK, MessageBoxIcon.Information)    ' en caso de error pone mensaje
             Exit Sub
 
@@ -1247,9 +1246,8 @@ error_dbf:
         cadena = cadena & vbCrLf
         fichero_805.Write(cadena)
         fichero_805.Close()
-        ' If the index changes, the type handler runs and reloads the vehicle list, including the
-        ' new name.
-        combotipo_805.SelectedIndex = 0
+        ' The type handler reloads the vehicle list of the current type, including the new name.
+        Combotipo_805_SelectedIndexChanged(combotipo_805, EventArgs.Empty)
         MessageBox.Show("Data successfully saved!", "Gallalia " & gallalia_main.version, MessageBoxButtons.OK, MessageBoxIcon.Information)    ' en caso de error pone mensaje
         Exit Sub
 

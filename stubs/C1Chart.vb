@@ -13,8 +13,18 @@ Namespace C1.Win.C1Chart
     End Enum
 
     Public Enum LinePatternEnum
+        None
         Solid
         DashDot2
+    End Enum
+
+    Public Enum FillTypeEnum
+        Solid
+        Hatch
+    End Enum
+
+    Public Enum HatchStyleEnum
+        Percent30 = HatchStyle.Percent30
     End Enum
 
     Public Enum AttachMethodEnum
@@ -119,10 +129,12 @@ Namespace C1.Win.C1Chart
                             Select(Function(p) Pixel(serie.X(p), serie.Y(p))).ToArray
                         If puntos.Length = 0 Then Continue For
                         If grupo.ChartType = Chart2DTypeEnum.Area AndAlso puntos.Length > 2 Then
-                            Using relleno As New SolidBrush(serie.LineStyle.Color)
+                            Using relleno As Brush = If(serie.FillStyle.FillType = FillTypeEnum.Hatch,
+                                    New HatchBrush(serie.FillStyle.HatchStyle, serie.LineStyle.Color, Color.Transparent),
+                                    New SolidBrush(serie.LineStyle.Color))
                                 g.FillPolygon(relleno, puntos)
                             End Using
-                        ElseIf puntos.Length > 1 Then
+                        ElseIf puntos.Length > 1 AndAlso serie.LineStyle.Pattern <> LinePatternEnum.None Then
                             Using linea As New Pen(serie.LineStyle.Color, serie.LineStyle.Thickness)
                                 If serie.LineStyle.Pattern = LinePatternEnum.DashDot2 Then linea.DashStyle = DashStyle.DashDot
                                 g.DrawLines(linea, puntos)
@@ -254,6 +266,7 @@ Namespace C1.Win.C1Chart
         Public ReadOnly Property Y As ChartDataArray
         Public ReadOnly Property LineStyle As New ChartLineStyle
         Public ReadOnly Property SymbolStyle As New ChartSymbolStyle
+        Public ReadOnly Property FillStyle As New ChartFillStyle
 
     End Class
 
@@ -289,8 +302,13 @@ Namespace C1.Win.C1Chart
 
     Public Class ChartLineStyle
         Public Property Color As Color = Color.Black
-        Public Property Pattern As LinePatternEnum
+        Public Property Pattern As LinePatternEnum = LinePatternEnum.Solid
         Public Property Thickness As Integer = 1
+    End Class
+
+    Public Class ChartFillStyle
+        Public Property FillType As FillTypeEnum
+        Public Property HatchStyle As HatchStyleEnum
     End Class
 
     Public Class ChartSymbolStyle

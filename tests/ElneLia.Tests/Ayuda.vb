@@ -34,9 +34,15 @@ Public Module Ayuda
         End Get
     End Property
 
-    ''' <summary>Shows the main window, clicks the menu entry and returns the tool it shows.</summary>
+    ''' <summary>
+    ''' Shows the main window, clicks the menu entry and returns the tool it shows, a new one: the
+    ''' tool shown before is closed first.
+    ''' </summary>
     Public Function Abrir(entrada As Func(Of gallalia_main, ToolStripMenuItem)) As Form
         Principal.Show()
+        For Each anterior As Form In Principal.panel_main.Controls.OfType(Of Form).ToArray
+            anterior.Close()
+        Next
         entrada(Principal).PerformClick()
         Return Principal.panel_main.Controls.OfType(Of Form).Single
     End Function

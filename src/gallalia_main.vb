@@ -1,5 +1,3 @@
-Imports System.IO
-
 Public Class gallalia_main
 
     Public version As String = "2021"
@@ -21,12 +19,12 @@ Public Class gallalia_main
         On Error Resume Next
 
         Dim kfile As String = Application.StartupPath & "\Resources\" & "license.lic"
-        If File.Exists(kfile) Then usercode = File.ReadAllText(kfile)
+        If IO.File.Exists(kfile) Then usercode = IO.File.ReadAllText(kfile)
 
         ' preferences.par holds the units code, then the theme code, as preferences.vb writes it.
         Dim pfile As String = Application.StartupPath & "\Resources\preferences.par"
-        If Not File.Exists(pfile) Then Exit Sub
-        Dim strFileText As String = File.ReadAllText(pfile)
+        If Not IO.File.Exists(pfile) Then Exit Sub
+        Dim strFileText As String = IO.File.ReadAllText(pfile)
         strFileText = Replace(strFileText, Chr(13), Chr(10))
         strFileText = Replace(strFileText, Chr(10) & Chr(10), Chr(10))
         Dim words() As String = Split(strFileText, Chr(10))
@@ -48,6 +46,15 @@ Public Class gallalia_main
         herramienta.Show()
     End Sub
 
+    ''' <summary>
+    ''' Shows a dialog over the main window and disposes of it when it closes.
+    ''' </summary>
+    Private Sub MostrarDialogo(ByVal dialogo As Form)
+        Using dialogo
+            dialogo.ShowDialog(Me)
+        End Using
+    End Sub
+
     Private Sub Menupropiedades_Click(sender As Object, e As EventArgs) Handles menupropiedades.Click
         Mostrar(propiedadesD_801)
     End Sub
@@ -65,27 +72,19 @@ Public Class gallalia_main
     End Sub
 
     Private Sub Menusoildb_Click(sender As Object, e As EventArgs) Handles menusoildb.Click
-        Using dialogo As New soildb
-            dialogo.ShowDialog(Me)
-        End Using
+        MostrarDialogo(New soildb)
     End Sub
 
     Private Sub Menupreferences_Click(sender As Object, e As EventArgs) Handles menupreferences.Click
-        Using dialogo As New preferences
-            dialogo.ShowDialog(Me)
-        End Using
+        MostrarDialogo(New preferences)
     End Sub
 
     Private Sub Menulicense_Click(sender As Object, e As EventArgs) Handles menulicense.Click
-        Using dialogo As New licmanager
-            dialogo.ShowDialog(Me)
-        End Using
+        MostrarDialogo(New licmanager)
     End Sub
 
     Private Sub Menuabout_Click(sender As Object, e As EventArgs) Handles menuabout.Click
-        Using dialogo As New about
-            dialogo.ShowDialog(Me)
-        End Using
+        MostrarDialogo(New about)
     End Sub
 
 End Class

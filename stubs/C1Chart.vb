@@ -1,9 +1,6 @@
 ' Stand-in for the ComponentOne chart (C1.Win.C1Chart), which no registry serves: a plain drawing
 ' of its series as lines, points or filled areas within the axis ranges. Only the members that the
 ' program's forms call.
-Imports System.ComponentModel
-Imports System.Drawing.Drawing2D
-Imports System.Drawing.Imaging
 
 Namespace C1.Win.C1Chart
 

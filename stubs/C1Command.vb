@@ -1,7 +1,6 @@
 ' Stand-in for the ComponentOne tab control (C1.Win.C1Command), which no registry serves: the
 ' standard tab control, with the designer's settings kept. Only the members that the program's
 ' forms call.
-Imports System.ComponentModel
 
 Namespace C1.Win.C1Command
 

@@ -1,7 +1,6 @@
 ' Stand-in for the ComponentOne grid control (C1.Win.C1FlexGrid), which no registry serves: a plain
 ' grid that keeps and draws its cells, row 0 being the header row, and selects the row the user
 ' clicks. Only the members that the program's forms call.
-Imports System.ComponentModel
 
 Namespace C1.Win.C1FlexGrid
 

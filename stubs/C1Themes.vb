@@ -1,7 +1,6 @@
 ' Stand-in for the ComponentOne theming engine (C1.Win.C1Themes), which no registry serves: a theme
 ' is a pair of colours, and applying it gives a control those colours. Only the members that the
 ' program's forms call.
-Imports System.ComponentModel
 
 Namespace C1.Win.C1Themes
 

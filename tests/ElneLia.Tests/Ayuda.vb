@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 <Assembly: AssemblyFixture(GetType(ElneLia.Tests.Cierre))>
 
 ''' <summary>

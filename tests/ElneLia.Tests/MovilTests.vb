@@ -1,5 +1,3 @@
-Imports System.Xml.Linq
-
 ''' <summary>Vehicle loads: the shipped vehicles, the axle grid, the vehicle files and the XML export.</summary>
 Public Class MovilTests
 

@@ -17,7 +17,6 @@ Namespace C1.Win.C1FlexGrid
     End Enum
 
     Public Enum ShowThemedHeadersEnum
-        None
         Columns
         Rows
     End Enum
@@ -108,7 +107,6 @@ Namespace C1.Win.C1FlexGrid
             Dim fila As Integer = (e.Y - AutoScrollPosition.Y) \ Rows.DefaultSize
             If fila >= 1 AndAlso fila < celdas.Count Then
                 Selection.r1 = fila
-                Selection.r2 = fila
                 Selection.c1 = 0
                 Selection.c2 = anchos.Length - 1
                 Invalidate()
@@ -192,11 +190,10 @@ Namespace C1.Win.C1FlexGrid
 
     End Class
 
-    ''' <summary>The cells from row r1, column c1 to row r2, column c2.</summary>
+    ''' <summary>The cells of row r1 from column c1 to column c2.</summary>
     Public Class CellRange
         Public r1 As Integer = 1
         Public c1 As Integer
-        Public r2 As Integer = 1
         Public c2 As Integer
 
         Public Function ContainsCol(col As Integer) As Boolean

@@ -144,16 +144,15 @@ Public Class distcargasD_804
         End If
 
         Dim A As Double
-        ' A is converted to cm: inches are multiplied by 2.54 and millimetres by 0.1. An unknown
-        ' unit string leaves A at 0.
+        ' A stays in the unit typed, like X and e in the grids. An unknown unit string leaves A at 0.
         If gallalia_main.unidades = "MKS" Then
             A = Me.txta_804.Text
 
         ElseIf gallalia_main.unidades = "US" Then
-            A = Me.txta_804.Text * 2.54
+            A = Me.txta_804.Text
 
         ElseIf gallalia_main.unidades = "SI" Then
-            A = Me.txta_804.Text * 0.1
+            A = Me.txta_804.Text
 
         Else
         End If
@@ -240,14 +239,14 @@ Public Class distcargasD_804
 
         txtres_804.AppendText(vbNewLine)
 
-        ' MKS prints the computed values unchanged, while US and SI divide them by their factors.
+        ' The reactions are printed in the unit of the loads, as computed.
         For i = 1 To Me.grid1_804.Rows.Count - 2
             If gallalia_main.unidades = "MKS" Then
                 txtres_804.AppendText(Format(lista1(i - 1), "###,###,##0.000") & ", ")
             ElseIf gallalia_main.unidades = "US" Then
-                txtres_804.AppendText(Format(lista1(i - 1) / 0.453592, "###,###,##0.000") & ", ")
+                txtres_804.AppendText(Format(lista1(i - 1), "###,###,##0.000") & ", ")
             ElseIf gallalia_main.unidades = "SI" Then
-                txtres_804.AppendText(Format(lista1(i - 1) / 0.101972, "###,###,##0.000") & ", ")
+                txtres_804.AppendText(Format(lista1(i - 1), "###,###,##0.000") & ", ")
             Else
             End If
         Next
@@ -258,10 +257,10 @@ Public Class distcargasD_804
             txtres_804.AppendText("Sum of reactions Ri [T] = " & Format(suma1, "###,###,##0.000"))
             txtres_804.AppendText(vbNewLine)
         ElseIf gallalia_main.unidades = "US" Then
-            txtres_804.AppendText("Sum of reactions Ri [k] = " & Format(suma1 / 0.453592, "###,###,##0.000"))
+            txtres_804.AppendText("Sum of reactions Ri [k] = " & Format(suma1, "###,###,##0.000"))
             txtres_804.AppendText(vbNewLine)
         ElseIf gallalia_main.unidades = "SI" Then
-            txtres_804.AppendText("Sum of reactions Ri [kN] = " & Format(suma1 / 0.101972, "###,###,##0.000"))
+            txtres_804.AppendText("Sum of reactions Ri [kN] = " & Format(suma1, "###,###,##0.000"))
             txtres_804.AppendText(vbNewLine)
         Else
         End If
@@ -284,7 +283,7 @@ Public Class distcargasD_804
 
         txtres_804.AppendText("Dimensions")
         txtres_804.AppendText(vbNewLine)
-        ' The note echoes the entries exactly as typed, in the user's units, not the converted A.
+        ' The note echoes the entries exactly as typed, in the user's units.
         txtres_804.AppendText(Label1.Text & " = " & Me.txta_804.Text & vbNewLine)
         txtres_804.AppendText(vbNewLine)
 

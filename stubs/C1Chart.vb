@@ -66,10 +66,10 @@ Namespace C1.Win.C1Chart
 
         ''' <summary>Puts the chart's picture on the clipboard.</summary>
         Public Sub SaveImage(format As ImageFormat)
-            Using imagen As New Bitmap(Width, Height)
-                DrawToBitmap(imagen, ClientRectangle)
-                Clipboard.SetImage(imagen)
-            End Using
+            ' Not disposed: the clipboard reads the bitmap only when another program pastes it.
+            Dim imagen As New Bitmap(Width, Height)
+            DrawToBitmap(imagen, ClientRectangle)
+            Clipboard.SetImage(imagen)
         End Sub
 
         ''' <summary>The rectangle in pixels that the axis ranges fill.</summary>

@@ -44,6 +44,18 @@ Public Class DistcargasTests
     End Sub
 
     <Fact>
+    Public Sub OnePressOfCopyPutsTheWholeResultsOnTheClipboard()
+        Dim herramienta As distcargasD_804 = Abrir(Function(m) m.menudistcargas)
+        herramienta.txta_804.Text = "200"
+        Agregar(herramienta.btnadd_804, herramienta.txtx_804, "100")
+        Agregar(herramienta.btnadd2_804, herramienta.txtp_804, "9", herramienta.txte_804, "100")
+        herramienta.btncalc_804.PerformClick()
+        Clipboard.Clear()
+        herramienta.RibbonButton3.PerformClick()
+        Assert.Equal(herramienta.txtres_804.Text, Clipboard.GetText)
+    End Sub
+
+    <Fact>
     Public Sub BeamsAndLoadsAreEditedAndDeletedAndAnEmptyPositionAddsNothing()
         Dim herramienta As distcargasD_804 = Abrir(Function(m) m.menudistcargas)
         herramienta.btnclt_804.PerformClick()

@@ -53,6 +53,9 @@ Public Class gallalia_main
         Using dialogo
             dialogo.ShowDialog(Me)
         End Using
+        ' Preferences and the license manager close this window from inside the dialog; under Mono
+        ' Application.Run then waits for ever, so the program ends here.
+        If IsDisposed Then End
     End Sub
 
     Private Sub Menupropiedades_Click(sender As Object, e As EventArgs) Handles menupropiedades.Click

@@ -87,11 +87,16 @@ Namespace C1.Win.C1Chart
             Return {minimo, maximo}
         End Function
 
+        ''' <summary>The X and the Y axis ranges over the points of all the series.</summary>
+        Private Function Rangos() As Double()()
+            Dim series = ChartGroups.SelectMany(Function(grupo) grupo.ChartData.SeriesList)
+            Return {Rango(ChartArea.AxisX, series.SelectMany(Function(serie) serie.X.valores)),
+                    Rango(ChartArea.AxisY, series.SelectMany(Function(serie) serie.Y.valores))}
+        End Function
+
         ''' <summary>Turns a data point into a pixel.</summary>
         Friend Function Pixel(x As Double, y As Double) As PointF
-            Dim series = ChartGroups.SelectMany(Function(grupo) grupo.ChartData.SeriesList)
-            Dim rx = Rango(ChartArea.AxisX, series.SelectMany(Function(serie) serie.X.valores))
-            Dim ry = Rango(ChartArea.AxisY, series.SelectMany(Function(serie) serie.Y.valores))
+            Dim ejes = Rangos(), rx = ejes(0), ry = ejes(1)
             Dim r = Trazado
             Return New PointF(CSng(r.Left + (x - rx(0)) / (rx(1) - rx(0)) * r.Width),
                               CSng(r.Bottom - (y - ry(0)) / (ry(1) - ry(0)) * r.Height))
@@ -101,9 +106,7 @@ Namespace C1.Win.C1Chart
             Dim g As Graphics = e.Graphics
             g.SmoothingMode = SmoothingMode.AntiAlias
             Dim r = Trazado
-            Dim series = ChartGroups.SelectMany(Function(grupo) grupo.ChartData.SeriesList)
-            Dim rx = Rango(ChartArea.AxisX, series.SelectMany(Function(serie) serie.X.valores))
-            Dim ry = Rango(ChartArea.AxisY, series.SelectMany(Function(serie) serie.Y.valores))
+            Dim ejes = Rangos(), rx = ejes(0), ry = ejes(1)
             Using texto As New SolidBrush(ForeColor), eje As New Pen(ForeColor)
                 ' The axes with five divisions each, and their titles.
                 g.DrawRectangle(eje, r)

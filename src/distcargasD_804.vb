@@ -121,6 +121,7 @@ Public Class distcargasD_804
 
         txtres_804.SelectionFont = New Font(txtres_804.Font, FontStyle.Bold)
         txtres_804.AppendText("<<<Results>>>")
+        txtres_804.SelectionFont = New Font(txtres_804.Font, FontStyle.Regular)
         txtres_804.AppendText(vbNewLine & vbNewLine & vbNewLine)
 
         ' The status is reset first so that any early exit below leaves the results marked as not
@@ -198,6 +199,9 @@ Public Class distcargasD_804
         For i = 1 To Me.grid1_804.Rows.Count - 2
             sumalineas = sumalineas + (1 * (Me.grid1_804.Item(i, 1) - (A / 2)) ^ 2)
         Next
+        ' A sum of 0 means every offset X - A/2 is 0, so each beam takes P/n: a divisor of 1 gives
+        ' that instead of 0/0.
+        If sumalineas = 0 Then sumalineas = 1
 
         ' The reaction of beam x is the sum over all loads of P/n * (1 + (e - A/2)(X - A/2) n /
         ' sumalineas). With the beams above and one load P = 9 at e = 150: R1 = 3*(1 - 1.5) =
@@ -270,6 +274,7 @@ Public Class distcargasD_804
 
         txtres_804.SelectionFont = New Font(txtres_804.Font, FontStyle.Bold)
         txtres_804.AppendText("<<<Calculation note>>>")
+        txtres_804.SelectionFont = New Font(txtres_804.Font, FontStyle.Regular)
         txtres_804.AppendText(vbNewLine & vbNewLine & vbNewLine)
 
         txtres_804.AppendText("Gallalia SDS - Tools " & gallalia_main.version & ", All rights reserved @ RENRETRO " & gallalia_main.version)

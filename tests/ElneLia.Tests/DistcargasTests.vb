@@ -21,6 +21,13 @@ Public Class DistcargasTests
         ' P = 6 at 50 gives 5, 2, -1.
         Assert.Contains("3.500, 5.000, 6.500, ", herramienta.txtres_804.Text)
         Assert.Contains("Sum of reactions Ri [T] = 15.000", herramienta.txtres_804.Text)
+
+        ' A single beam at the deck centre, A/2, takes every load whole.
+        herramienta.btnclt_804.PerformClick()
+        Agregar(herramienta.btnadd_804, herramienta.txtx_804, "100")
+        herramienta.btncalc_804.PerformClick()
+        Assert.Contains("15.000, ", herramienta.txtres_804.Text)
+        Assert.Contains("Sum of reactions Ri [T] = 15.000", herramienta.txtres_804.Text)
     End Sub
 
     <Fact>

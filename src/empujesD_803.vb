@@ -189,6 +189,7 @@ salir:
         ' With the box just emptied, the bold font applies to the heading appended next.
         txtres_803.SelectionFont = New System.Drawing.Font(txtres_803.Font, System.Drawing.FontStyle.Bold)
         txtres_803.AppendText("<<<Results>>>")
+        txtres_803.SelectionFont = New System.Drawing.Font(txtres_803.Font, System.Drawing.FontStyle.Regular)
         txtres_803.AppendText(Chr(13) + Chr(10))
         txtres_803.AppendText(Chr(13) + Chr(10))
         txtres_803.AppendText(Chr(13) + Chr(10))
@@ -701,6 +702,7 @@ Quit3:
         Else
             txtres_803.SelectionColor = Color.Red
             txtres_803.AppendText("Soil angle greater than friction angle")
+            txtres_803.SelectionColor = txtres_803.ForeColor
             txtres_803.AppendText(Chr(13) + Chr(10))
             lblwarn1_803.Image = My.Resources.Resource1.warn
             lblwarn2_803.Image = My.Resources.Resource1.warn
@@ -709,6 +711,7 @@ Quit3:
         Else
             txtres_803.SelectionColor = Color.Red
             txtres_803.AppendText("Wall angle greater than friction angle")
+            txtres_803.SelectionColor = txtres_803.ForeColor
             txtres_803.AppendText(Chr(13) + Chr(10))
             lblwarn1_803.Image = My.Resources.Resource1.warn
             lblwarn2_803.Image = My.Resources.Resource1.warn
@@ -726,6 +729,7 @@ Quit3:
         Else
             txtres_803.SelectionColor = Color.Red
             txtres_803.AppendText("Coefficients do not fulfill the condition Ka < Ko < Kp")
+            txtres_803.SelectionColor = txtres_803.ForeColor
             txtres_803.AppendText(Chr(13) + Chr(10))
             lblwarn1_803.Image = My.Resources.Resource1.warn
             lblwarn2_803.Image = My.Resources.Resource1.warn
@@ -824,6 +828,7 @@ Quit3:
             Else
                 txtres_803.SelectionColor = Color.Red
                 txtres_803.AppendText("Coefficients do not fulfill the condition Ka < Ko < Kp")
+                txtres_803.SelectionColor = txtres_803.ForeColor
                 txtres_803.AppendText(Chr(13) + Chr(10))
                 lblwarn1_803.Image = My.Resources.Resource1.warn
                 lblwarn2_803.Image = My.Resources.Resource1.warn
@@ -977,6 +982,7 @@ Quit3:
 
         txtres_803.SelectionFont = New System.Drawing.Font(txtres_803.Font, System.Drawing.FontStyle.Bold)
         txtres_803.AppendText("<<<Calculation note>>>")
+        txtres_803.SelectionFont = New System.Drawing.Font(txtres_803.Font, System.Drawing.FontStyle.Regular)
         txtres_803.AppendText(Chr(13) + Chr(10))
         txtres_803.AppendText(Chr(13) + Chr(10))
         txtres_803.AppendText(Chr(13) + Chr(10))
@@ -1019,10 +1025,12 @@ Quit3:
             txtres_803.AppendText("(γs [T/m3] = " & gamma_803 & ", φ [⁰] = " & fi_803 & ", μ = " & miu_803 & ", c [T/m2] = " & c_803 & ", σa [T/m2] = " & qa_803 & ")" & Chr(13) & Chr(10))
 
         ElseIf gallalia_main.unidades = "US" Then
-            txtres_803.AppendText("(γs [k/ft3] = " & gamma_803 & ", φ [⁰] = " & fi_803 & ", μ = " & miu_803 & ", c [k/ft2] = " & c_803 & ", σa [k/ft2] = " & qa_803 & ")" & Chr(13) & Chr(10))
+            ' gamma_803, c_803 and qa_803 hold T and m; ln3 is still the soil's line as read, in the
+            ' user's units.
+            txtres_803.AppendText("(γs [k/ft3] = " & ln3.GetValue(1) & ", φ [⁰] = " & fi_803 & ", μ = " & miu_803 & ", c [k/ft2] = " & ln3.GetValue(4) & ", σa [k/ft2] = " & ln3.GetValue(5) & ")" & Chr(13) & Chr(10))
 
         ElseIf gallalia_main.unidades = "SI" Then
-            txtres_803.AppendText("(γs [kN/m3] = " & gamma_803 & ", φ [⁰] = " & fi_803 & ", μ = " & miu_803 & ", c [kN/m2] = " & c_803 & ", σa [kN/m2] = " & qa_803 & ")" & Chr(13) & Chr(10))
+            txtres_803.AppendText("(γs [kN/m3] = " & ln3.GetValue(1) & ", φ [⁰] = " & fi_803 & ", μ = " & miu_803 & ", c [kN/m2] = " & ln3.GetValue(4) & ", σa [kN/m2] = " & ln3.GetValue(5) & ")" & Chr(13) & Chr(10))
 
         Else
 
@@ -1458,11 +1466,11 @@ salir:
 
         Dim archivoSoil As String = System.Windows.Forms.Application.StartupPath & "\Resources\Soil.dbf"
         Dim sr2 As System.IO.StreamReader
+        On Error GoTo salir
         sr2 = New System.IO.StreamReader(archivoSoil)
         combosuelo_803.Items.Clear()
 
         'carga del combo tipo suelo
-        On Error GoTo salir
         Dim leer2 As String = sr2.ReadToEnd()
         sr2.Close()
 

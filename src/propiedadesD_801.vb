@@ -91,6 +91,7 @@ Public Class propiedadesD_801
         txtres_801.Text = ""
         txtres_801.SelectionFont = New Font(txtres_801.Font, FontStyle.Bold)
         txtres_801.AppendText("<<<Results>>>")
+        txtres_801.SelectionFont = New Font(txtres_801.Font, FontStyle.Regular)
         txtres_801.AppendText(ControlChars.NewLine)
         txtres_801.AppendText(ControlChars.NewLine)
         txtres_801.AppendText(ControlChars.NewLine)
@@ -753,6 +754,7 @@ Public Class propiedadesD_801
         ' The bold selection font is set just before this header, so the header stands out.
         txtres_801.SelectionFont = New Font(txtres_801.Font, FontStyle.Bold)
         txtres_801.AppendText("<<<Calculation note>>>")
+        txtres_801.SelectionFont = New Font(txtres_801.Font, FontStyle.Regular)
         txtres_801.AppendText(ControlChars.NewLine)
         txtres_801.AppendText(ControlChars.NewLine)
         txtres_801.AppendText(ControlChars.NewLine)

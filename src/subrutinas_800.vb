@@ -825,7 +825,8 @@ Public Class subrutinas_800
         'modulos de primer momento: 
 
         zy = ((b2 * h ^ 2) / 4) - (((b2 - (2 * (tw / 10))) * ((h - (2 * (tf1 / 10))) ^ 2)) / 4)
-        zz = ((h * b2 ^ 2) / 4) - (((h - (2 * (tf1 / 10))) * ((b2 - (2 * (tw / 10))) ^ 2)) / 4)
+        ' The plates span b2; the webs stand beside the clear width b1, at b1/2 + tw/20.
+        zz = 2 * ((tf1 / 10) * (b2 ^ 2) / 4) + ((2 * ((h - (2 * (tf1 / 10))) * (tw / 10))) * ((0.5 * b1) + (0.5 * (tw / 10))))
 
         'Constante de alabeo:
         cw = 0
@@ -2245,8 +2246,17 @@ Public Class subrutinas_800
                 ElseIf (zi > z1 + z2) Then
 
                     ' This mirrors the step at z1. The pair p2 then 0 at depth z1 + z2 closes the
-                    ' strip band, and sw2 makes sure it is added only once.
+                    ' strip band, and sw2 makes sure it is added only once. A band thinner than
+                    ' the sample spacing holds no sample, so its opening step comes first here.
                     If (sw2 = 0) Then
+
+                        If (sw = 0) Then
+                            vecpi.Add(0)
+                            veczi.Add(-1 * (z1))
+                            vecpi.Add(p2)
+                            veczi.Add(-1 * (z1))
+                            sw = 1
+                        End If
 
                         vecpi.Add(p2)
                         veczi.Add(-1 * (z1 + z2))

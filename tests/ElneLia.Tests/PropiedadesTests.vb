@@ -34,6 +34,21 @@ Public Class PropiedadesTests
     End Sub
 
     <Fact>
+    Public Sub BoxWithOverhangingPlatesHasItsWebsBesideTheClearWidth()
+        Dim herramienta As propiedadesD_801 = Abrir(Function(m) m.menupropiedades)
+        herramienta.btnsecc6_801.PerformClick()
+        ' b1 = 20 cm clear, plates 40 × 1 cm, h = 30 cm, webs 1 cm at 10.5 cm from the centre:
+        ' Zy = 40·1·29 + 1·28²/2 = 1552, Zz = 2·1·40²/4 + 2·1·28·10.5 = 1388.
+        For Each valor In {(herramienta.txtb1_801, "20"), (herramienta.txtb2_801, "40"), (herramienta.txth_801, "30"),
+                           (herramienta.txttf1_801, "10"), (herramienta.txttw_801, "10")}
+            valor.Item1.Text = valor.Item2
+        Next
+        herramienta.btncalc_801.PerformClick()
+        Assert.Contains("Zy [cm3] = 1,552.00", herramienta.txtres_801.Text)
+        Assert.Contains("Zz [cm3] = 1,388.00", herramienta.txtres_801.Text)
+    End Sub
+
+    <Fact>
     Public Sub InclinedWebBoxGoesThroughItsOwnRoutine()
         Dim herramienta As propiedadesD_801 = Abrir(Function(m) m.menupropiedades)
         herramienta.btnsecc101_801.PerformClick()

@@ -57,9 +57,10 @@ Public Class movilD_805
         ' If this changes the index, the type handler runs, setting the grid headers and filling
         ' the vehicle list.
         combotipo_805.SelectedIndex = 0                                                                             ' Tipo por defecto (simétrica)
-        ' This needs the vehicle list already filled. If this changes the index, the vehicle
-        ' handler runs and loads and plots the first vehicle.
-        combovehiculo_805.SelectedIndex = 0
+        ' This needs the vehicle list already filled; with no vehicle in the file the list stays
+        ' empty. If this changes the index, the vehicle handler runs and loads and plots the first
+        ' vehicle.
+        If combovehiculo_805.Items.Count > 0 Then combovehiculo_805.SelectedIndex = 0
         txtfxstr_805.Enabled = False
         txtfystr_805.Enabled = False
         txtfzstr_805.Enabled = False
@@ -1088,6 +1089,7 @@ error_dbf:
             txtb_805.BackColor = Color.Red
             Exit Sub
         End If
+        On Error GoTo error_datos
         h3 = CDbl(txtb_805.Text)
         ' b, d1 and d2 must not be negative. Zero is accepted.
         If h3 < 0 Then
@@ -1143,9 +1145,6 @@ error_dbf:
                 Exit Sub
             End If
         Next
-        ' Opening the writer empties the file. The duplicate check runs first, so a rejected name
-        ' leaves the file as it was.
-        Dim fichero_805 As New StreamWriter(file2_805)
         Dim cadena As String = ""
         NumLines = UBound(strlines) + 1
         Dim inc As Integer
@@ -1244,11 +1243,18 @@ error_dbf:
             cadena = cadena & "Gallalia arbitrary vehicle database"         ' máximo 40 caract.
         End If
         cadena = cadena & vbCrLf
+        ' Opening the writer empties the file. The duplicate check and the conversions run first,
+        ' so a rejected name or a value that is not a number leaves the file as it was.
+        Dim fichero_805 As New StreamWriter(file2_805)
         fichero_805.Write(cadena)
         fichero_805.Close()
         ' The type handler reloads the vehicle list of the current type, including the new name.
         Combotipo_805_SelectedIndexChanged(combotipo_805, EventArgs.Empty)
         MessageBox.Show("Data successfully saved!", "Gallalia " & gallalia_main.version, MessageBoxButtons.OK, MessageBoxIcon.Information)    ' en caso de error pone mensaje
+        Exit Sub
+
+error_datos:
+        MessageBox.Show("Data entry error!", "Gallalia " & gallalia_main.version, MessageBoxButtons.OK, MessageBoxIcon.Warning)    ' en caso de error pone mensaje
         Exit Sub
 
 error_file:
@@ -1372,8 +1378,9 @@ error_file:
                 If strwords(0) = "---INFO---" Then
                     Exit For
                 End If
-                ' Every row gets ID 0, and file fields are copied as text without conversion.
-                cadena = cadena & "<row ID=" & Chr(34) & "0" & Chr(34) & " NAME=" & Chr(34) & strwords(0) & Chr(34) & " X=" & Chr(34) & strwords(1) & Chr(34) & " S=" & Chr(34) & strwords(2) & Chr(34)
+                ' Every row gets ID 0, and file fields are copied as text without conversion, the name
+                ' escaped for XML.
+                cadena = cadena & "<row ID=" & Chr(34) & "0" & Chr(34) & " NAME=" & Chr(34) & System.Security.SecurityElement.Escape(strwords(0)) & Chr(34) & " X=" & Chr(34) & strwords(1) & Chr(34) & " S=" & Chr(34) & strwords(2) & Chr(34)
                 ' Symmetric rows take TYPE 1 and DX, DY 0, the same fixed values Save writes in
                 ' fields 3 to 5.
                 cadena = cadena & " TYPE=" & Chr(34) & "1" & Chr(34) & " DX=" & Chr(34) & "0" & Chr(34) & " DY=" & Chr(34) & "0" & Chr(34) & " P=" & Chr(34) & strwords(6) & Chr(34) & " B=" & Chr(34) & strwords(7) & Chr(34) & " D1=" & Chr(34) & strwords(8) & Chr(34) & " D2=" & Chr(34) & strwords(9) & Chr(34)
@@ -1416,7 +1423,7 @@ error_file:
                 If strwords(0) = "---INFO---" Then
                     Exit For
                 End If
-                cadena = cadena & "<row ID=" & Chr(34) & "0" & Chr(34) & " NAME=" & Chr(34) & strwords(0) & Chr(34) & " X=" & Chr(34) & strwords(1) & Chr(34) & " S=" & Chr(34) & strwords(2) & Chr(34)
+                cadena = cadena & "<row ID=" & Chr(34) & "0" & Chr(34) & " NAME=" & Chr(34) & System.Security.SecurityElement.Escape(strwords(0)) & Chr(34) & " X=" & Chr(34) & strwords(1) & Chr(34) & " S=" & Chr(34) & strwords(2) & Chr(34)
                 ' Arbitrary rows take TYPE 10, with DX and DY from fields 4 and 5.
                 cadena = cadena & " TYPE=" & Chr(34) & "10" & Chr(34) & " DX=" & Chr(34) & strwords(4) & Chr(34) & " DY=" & Chr(34) & strwords(5) & Chr(34) & " P=" & Chr(34) & strwords(6) & Chr(34) & " B=" & Chr(34) & strwords(7) & Chr(34) & " D1=" & Chr(34) & strwords(8) & Chr(34) & " D2=" & Chr(34) & strwords(9) & Chr(34)
                 cadena = cadena & "/>" & vbCrLf

@@ -94,16 +94,38 @@ Public Class MovilTests
     End Sub
 
     <Fact>
-    Public Sub SavingWithNoNameOrARepeatedNameWritesNothing()
-        Dim antes = File.ReadAllText(Archivo("V_gallalia_sym.dbf"))
-        Dim herramienta As movilD_805 = Abrir(Function(m) m.menumovil)
-        herramienta.combovehiculo_805.SelectedIndex = 0
-        herramienta.txtnombre_805.Text = ""
-        herramienta.btnsave1_805.PerformClick()
-        Assert.Equal(Color.Red, herramienta.txtnombre_805.BackColor)
-        herramienta.txtnombre_805.Text = "HL-93 design tandem"
-        Assert.Equal({"Error: vehicle already exists!"}, Mensajes(Sub() herramienta.btnsave1_805.PerformClick()))
-        Assert.Equal(antes, File.ReadAllText(Archivo("V_gallalia_sym.dbf")))
+    Public Sub SavingWithNoNameARepeatedNameOrATextValueWritesNothing()
+        ConArchivo("V_gallalia_sym.dbf",
+            Sub()
+                Dim antes = File.ReadAllText(Archivo("V_gallalia_sym.dbf"))
+                Dim herramienta As movilD_805 = Abrir(Function(m) m.menumovil)
+                herramienta.combovehiculo_805.SelectedIndex = 0
+                herramienta.txtnombre_805.Text = ""
+                herramienta.btnsave1_805.PerformClick()
+                Assert.Equal(Color.Red, herramienta.txtnombre_805.BackColor)
+                herramienta.txtnombre_805.Text = "HL-93 design tandem"
+                Assert.Equal({"Error: vehicle already exists!"}, Mensajes(Sub() herramienta.btnsave1_805.PerformClick()))
+
+                herramienta.txtnombre_805.Text = "Test truck"
+                Dim b = herramienta.txtb_805.Text
+                herramienta.txtb_805.Text = "x"
+                Assert.Equal({"Data entry error!"}, Mensajes(Sub() herramienta.btnsave1_805.PerformClick()))
+                herramienta.txtb_805.Text = b
+                herramienta.grid1_805(1, 1) = "x"
+                Assert.Equal({"File error!"}, Mensajes(Sub() herramienta.btnsave1_805.PerformClick()))
+                Assert.Equal(antes, File.ReadAllText(Archivo("V_gallalia_sym.dbf")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WithNoVehiclesSavedTheToolOpensWithAnEmptyList()
+        ConArchivo("V_gallalia_sym.dbf",
+            Sub()
+                File.WriteAllText(Archivo("V_gallalia_sym.dbf"), "---INFO---" & vbCrLf)
+                Dim herramienta As movilD_805 = Abrir(Function(m) m.menumovil)
+                Assert.Empty(herramienta.combovehiculo_805.Items)
+                Assert.Equal(2, herramienta.grid1_805.Rows.Count)
+            End Sub)
     End Sub
 
 End Class

@@ -68,6 +68,7 @@ Public Class soildb
 
         Dim arc As String = Application.StartupPath & "\Resources\Soil.dbf"
 
+        On Error GoTo L1
         Dim reader As StreamReader = New StreamReader(arc)
 
         ' Start from a single blank row; each line that is kept adds one row.
@@ -80,7 +81,6 @@ Public Class soildb
         grid1.Item(1, 5) = ""
         grid1.Item(1, 6) = ""
 
-        On Error GoTo L1
         Dim arc1 As String = reader.ReadToEnd
         reader.Close()
 

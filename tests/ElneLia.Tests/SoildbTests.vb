@@ -43,6 +43,18 @@ Public Class SoildbTests
     End Sub
 
     <Fact>
+    Public Sub AMissingSoilFileIsReportedAndLeavesOneBlankRow()
+        ConArchivo("Soil.dbf",
+            Sub()
+                File.Delete(Archivo("Soil.dbf"))
+                Using dialogo As New soildb
+                    Assert.Equal({"Program error, please report!"}, Mensajes(Sub() dialogo.Show()))
+                    Assert.Equal(2, dialogo.grid1.Rows.Count)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AnEmptyNameTurnsRedAndARepeatedNameIsRefused()
         Using dialogo As New soildb
             dialogo.Show()

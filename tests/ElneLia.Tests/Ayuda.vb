@@ -82,6 +82,16 @@ Public Module Ayuda
         Return textos
     End Function
 
+    ''' <summary>Runs the action with the US units and then goes back to MKS.</summary>
+    Public Sub EnUs(accion As Action)
+        Principal.unidades = "US"
+        Try
+            accion()
+        Finally
+            Principal.unidades = "MKS"
+        End Try
+    End Sub
+
     ''' <summary>Runs the action and then puts the data file back as it was.</summary>
     Public Sub ConArchivo(nombre As String, accion As Action)
         Dim ruta = Archivo(nombre)

@@ -33,18 +33,13 @@ Public Class DistcargasTests
     <Fact>
     Public Sub UsDeckIsCheckedAndSharedInInchesAndKips()
         Dim herramienta As distcargasD_804 = Abrir(Function(m) m.menudistcargas)
-        Principal.unidades = "US"
-        Try
-            herramienta.txta_804.Text = "330"
-            For Each x In {"48", "126", "204", "282"}
-                Agregar(herramienta.btnadd_804, herramienta.txtx_804, x)
-            Next
-            Agregar(herramienta.btnadd2_804, herramienta.txtp_804, "26", herramienta.txte_804, "80")
-            Agregar(herramienta.btnadd2_804, herramienta.txtp_804, "16", herramienta.txte_804, "255")
-            herramienta.btncalc_804.PerformClick()
-        Finally
-            Principal.unidades = "MKS"
-        End Try
+        herramienta.txta_804.Text = "330"
+        For Each x In {"48", "126", "204", "282"}
+            Agregar(herramienta.btnadd_804, herramienta.txtx_804, x)
+        Next
+        Agregar(herramienta.btnadd2_804, herramienta.txtp_804, "26", herramienta.txte_804, "80")
+        Agregar(herramienta.btnadd2_804, herramienta.txtp_804, "16", herramienta.txte_804, "255")
+        EnUs(Sub() herramienta.btncalc_804.PerformClick())
         ' Offsets from A/2 = 165 in: ±117, ±39, Σ = 30420; 26 k at -85 and 16 k at 90.
         Assert.Contains("13.462, 11.487, 9.513, 7.538, ", herramienta.txtres_804.Text)
         Assert.Contains("Sum of reactions Ri [k] = 42.000", herramienta.txtres_804.Text)

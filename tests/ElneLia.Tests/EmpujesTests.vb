@@ -33,12 +33,7 @@ Public Class EmpujesTests
     <Fact>
     Public Sub UsNoteShowsTheSoilInTheUnitsOfTheDatabase()
         Dim herramienta = Abrir6m()
-        Principal.unidades = "US"
-        Try
-            herramienta.btncalc_803.PerformClick()
-        Finally
-            Principal.unidades = "MKS"
-        End Try
+        EnUs(Sub() herramienta.btncalc_803.PerformClick())
         ' The soil file is read in the active units: 2 k/ft3 and 30 k/ft2, as the file holds them.
         Assert.Contains("(γs [k/ft3] = 2, φ [⁰] = 35, μ = 0.55, c [k/ft2] = 0, σa [k/ft2] = 30)", herramienta.txtres_803.Text)
     End Sub

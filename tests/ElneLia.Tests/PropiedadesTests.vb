@@ -18,15 +18,10 @@ Public Class PropiedadesTests
         Assert.Equal("Results: Available", herramienta.RibbonLabel1.Text)
 
         ' b1 = 8 in, h = 12 in, wall 0.5 in: A = 96 - 77 = 19, I = 4507/12 and 2371/12.
-        Principal.unidades = "US"
-        Try
-            herramienta.txtb1_801.Text = "8"
-            herramienta.txth_801.Text = "12"
-            herramienta.txttw_801.Text = "0.5"
-            herramienta.btncalc_801.PerformClick()
-        Finally
-            Principal.unidades = "MKS"
-        End Try
+        herramienta.txtb1_801.Text = "8"
+        herramienta.txth_801.Text = "12"
+        herramienta.txttw_801.Text = "0.5"
+        EnUs(Sub() herramienta.btncalc_801.PerformClick())
         texto = herramienta.txtres_801.Text
         Assert.Contains("Ax [in2] = 19.00", texto)
         Assert.Contains("= 375.58", texto)

@@ -7,15 +7,21 @@ Public Class DistcargasTests
         boton.PerformClick()
     End Sub
 
+    ''' <summary>Types the deck width A and adds the beams at X and the loads as (P, e).</summary>
+    Private Shared Sub Tablero(herramienta As distcargasD_804, a As String, posiciones As String(), ParamArray cargas As (String, String)())
+        herramienta.txta_804.Text = a
+        For Each x In posiciones
+            Agregar(herramienta.btnadd_804, herramienta.txtx_804, x)
+        Next
+        For Each carga In cargas
+            Agregar(herramienta.btnadd2_804, herramienta.txtp_804, carga.Item1, herramienta.txte_804, carga.Item2)
+        Next
+    End Sub
+
     <Fact>
     Public Sub EachBeamTakesItsShareOfTheLoads()
         Dim herramienta As distcargasD_804 = Abrir(Function(m) m.menudistcargas)
-        herramienta.txta_804.Text = "200"
-        For Each x In {"50", "100", "150"}
-            Agregar(herramienta.btnadd_804, herramienta.txtx_804, x)
-        Next
-        Agregar(herramienta.btnadd2_804, herramienta.txtp_804, "9", herramienta.txte_804, "150")
-        Agregar(herramienta.btnadd2_804, herramienta.txtp_804, "6", herramienta.txte_804, "50")
+        Tablero(herramienta, "200", {"50", "100", "150"}, ("9", "150"), ("6", "50"))
         herramienta.btncalc_804.PerformClick()
         ' R = Σ P/n·(1 + (e - A/2)(X - A/2)·n/Σ(X - A/2)²), Σ = 5000: P = 9 at 150 gives -1.5, 3, 7.5;
         ' P = 6 at 50 gives 5, 2, -1.
@@ -33,12 +39,7 @@ Public Class DistcargasTests
     <Fact>
     Public Sub UsDeckIsCheckedAndSharedInInchesAndKips()
         Dim herramienta As distcargasD_804 = Abrir(Function(m) m.menudistcargas)
-        herramienta.txta_804.Text = "330"
-        For Each x In {"48", "126", "204", "282"}
-            Agregar(herramienta.btnadd_804, herramienta.txtx_804, x)
-        Next
-        Agregar(herramienta.btnadd2_804, herramienta.txtp_804, "26", herramienta.txte_804, "80")
-        Agregar(herramienta.btnadd2_804, herramienta.txtp_804, "16", herramienta.txte_804, "255")
+        Tablero(herramienta, "330", {"48", "126", "204", "282"}, ("26", "80"), ("16", "255"))
         EnUs(Sub() herramienta.btncalc_804.PerformClick())
         ' Offsets from A/2 = 165 in: ±117, ±39, Σ = 30420; 26 k at -85 and 16 k at 90.
         Assert.Contains("13.462, 11.487, 9.513, 7.538, ", herramienta.txtres_804.Text)
@@ -48,9 +49,7 @@ Public Class DistcargasTests
     <Fact>
     Public Sub OnePressOfCopyPutsTheWholeResultsOnTheClipboard()
         Dim herramienta As distcargasD_804 = Abrir(Function(m) m.menudistcargas)
-        herramienta.txta_804.Text = "200"
-        Agregar(herramienta.btnadd_804, herramienta.txtx_804, "100")
-        Agregar(herramienta.btnadd2_804, herramienta.txtp_804, "9", herramienta.txte_804, "100")
+        Tablero(herramienta, "200", {"100"}, ("9", "100"))
         herramienta.btncalc_804.PerformClick()
         Clipboard.Clear()
         herramienta.RibbonButton3.PerformClick()

@@ -351,7 +351,7 @@ Public Class subrutinas_800
     Public Sub Prop_secc_3(b1 As Double, b2 As Double, b3 As Double, h As Double, tf1 As Double, tf2 As Double, tw As Double, ByRef sumaarea As Double, ByRef ay As Double, ByRef az As Double, ByRef jtor As Double, ByRef iy As Double, ByRef iz As Double, ByRef ry As Double, ByRef rz As Double, ByRef yct As Double, ByRef ycb As Double, ByRef zct As Double, ByRef zcb As Double, ByRef syu As Double, ByRef syl As Double, ByRef sz As Double, ByRef wxy As Double, ByRef wxz As Double, ByRef zy As Double, ByRef zz As Double, ByRef cw As Double)
 
         'area total:
-        sumaarea = (3.141592653589793 * (b1 ^ 2) / 4) - (3.141592653589793 * ((b1 - (2 * (tw / 10))) ^ 2) / 4)
+        sumaarea = (Math.PI * (b1 ^ 2) / 4) - (Math.PI * ((b1 - (2 * (tw / 10))) ^ 2) / 4)
 
         'centroide parcial de la totalidad: 
         Dim ycg As Double
@@ -362,7 +362,7 @@ Public Class subrutinas_800
 
         'momento de inercia iy total para la seccion
 
-        iy = (3.141592653589793 * (b1 ^ 4) / 64) - (3.141592653589793 * ((b1 - (2 * (tw / 10))) ^ 4) / 64)
+        iy = (Math.PI * (b1 ^ 4) / 64) - (Math.PI * ((b1 - (2 * (tw / 10))) ^ 4) / 64)
 
         'Radio de giro respecto al eje y: 
 
@@ -380,7 +380,7 @@ Public Class subrutinas_800
 
         'momento de inercia iz total para la seccion
 
-        iz = (3.141592653589793 * (b1 ^ 4) / 64) - (3.141592653589793 * ((b1 - (2 * (tw / 10))) ^ 4) / 64)
+        iz = (Math.PI * (b1 ^ 4) / 64) - (Math.PI * ((b1 - (2 * (tw / 10))) ^ 4) / 64)
 
         'Radio de giro respecto al eje z: 
 
@@ -410,9 +410,9 @@ Public Class subrutinas_800
 
         'Factores de forma para la flexion no uniforme:
 
-        wxy = 2 * ((tw / 10) * ((3.141592653589793 * (b1 ^ 2) / 4) - (sumaarea)))
+        wxy = 2 * ((tw / 10) * ((Math.PI * (b1 ^ 2) / 4) - (sumaarea)))
         ' The void term π·b1²/4 - sumaarea is the area of the inner circle.
-        wxz = 2 * ((tw / 10) * ((3.141592653589793 * (b1 ^ 2) / 4) - (sumaarea)))
+        wxz = 2 * ((tw / 10) * ((Math.PI * (b1 ^ 2) / 4) - (sumaarea)))
 
         'modulos de primer momento: 
 
@@ -430,7 +430,7 @@ Public Class subrutinas_800
     Public Sub Prop_secc_4(b1 As Double, b2 As Double, b3 As Double, h As Double, tf1 As Double, tf2 As Double, tw As Double, ByRef sumaarea As Double, ByRef ay As Double, ByRef az As Double, ByRef jtor As Double, ByRef iy As Double, ByRef iz As Double, ByRef ry As Double, ByRef rz As Double, ByRef yct As Double, ByRef ycb As Double, ByRef zct As Double, ByRef zcb As Double, ByRef syu As Double, ByRef syl As Double, ByRef sz As Double, ByRef wxy As Double, ByRef wxz As Double, ByRef zy As Double, ByRef zz As Double, ByRef cw As Double)
 
         'area total:
-        sumaarea = 3.141592653589793 * (b1 ^ 2) / 4
+        sumaarea = Math.PI * (b1 ^ 2) / 4
 
         'centroide parcial de la totalidad: 
         Dim ycg As Double
@@ -440,7 +440,7 @@ Public Class subrutinas_800
 
         'momento de inercia iy total para la seccion
 
-        iy = 3.141592653589793 * (b1 ^ 4) / 64
+        iy = Math.PI * (b1 ^ 4) / 64
 
         'Radio de giro respecto al eje y: 
 
@@ -458,7 +458,7 @@ Public Class subrutinas_800
 
         'momento de inercia iz total para la seccion
 
-        iz = 3.141592653589793 * (b1 ^ 4) / 64
+        iz = Math.PI * (b1 ^ 4) / 64
 
         'Radio de giro respecto al eje z: 
 
@@ -470,7 +470,7 @@ Public Class subrutinas_800
 
         'constante torsional para seccion cajon equivalente de pared delgada: 
 
-        jtor = 3.141592653589793 * (b1 ^ 4) / 32
+        jtor = Math.PI * (b1 ^ 4) / 32
 
 
         'area efectiva de corte
@@ -487,9 +487,9 @@ Public Class subrutinas_800
 
         'Factores de forma para la flexion no uniforme:
 
-        wxy = 3.141592653589793 * (b1 ^ 3) / 16
+        wxy = Math.PI * (b1 ^ 3) / 16
         ' πD³/16 is used in both directions.
-        wxz = 3.141592653589793 * (b1 ^ 3) / 16
+        wxz = Math.PI * (b1 ^ 3) / 16
 
         'modulos de primer momento: 
 
@@ -803,7 +803,7 @@ Public Class subrutinas_800
 
         'seccion segun caso * pagina 7 excel de la plantilla de analisis de seccion transversal
 
-        jtor = jtor + (((1.3333333333333333)) * ((b2 - b1 - (2 * (tw / 10))) * ((tf1 / 10) ^ 3)))
+        jtor = jtor + ((4 / 3) * ((b2 - b1 - (2 * (tw / 10))) * ((tf1 / 10) ^ 3)))
 
         'area efectiva de corte
 
@@ -973,10 +973,10 @@ Public Class subrutinas_800
 
         'seccion segun caso * pagina 7 excel de la plantilla de analisis de seccion transversal
 
-        jtor = jtor + (((0.6666666666666666)) * ((b1 - b2 - (2 * (tw / 10))) * ((tf1 / 10) ^ 3)))
+        jtor = jtor + ((2 / 3) * ((b1 - b2 - (2 * (tw / 10))) * ((tf1 / 10) ^ 3)))
 
         ' The outstands of each plate beyond the webs are added as open strips, 2/3·width·t³.
-        jtor = jtor + (((0.6666666666666666)) * ((b3 - b2 - (2 * (tw / 10))) * ((tf2 / 10) ^ 3)))
+        jtor = jtor + ((2 / 3) * ((b3 - b2 - (2 * (tw / 10))) * ((tf2 / 10) ^ 3)))
 
         'area efectiva de corte
 
@@ -1359,10 +1359,10 @@ Public Class subrutinas_800
         area1 = 2 * (b1 * (tf1 / 10))
         ' The top plate width is the spread between the web tops, b2 + 2·hw·tan(delta), less b1 -
         ' tw.
-        area2 = (te / 10) * (b2 + (2 * (((h - (tf1 / 10) - (tf2 / 10))) * Math.Tan(delta * 0.017453292519943295))) - (b1 - (tw / 10)))
+        area2 = (te / 10) * (b2 + (2 * (((h - (tf1 / 10) - (tf2 / 10))) * Math.Tan(delta * (Math.PI / 180)))) - (b1 - (tw / 10)))
         ' The inclined web length is hw/cos(delta).
-        area3 = (tw / 10) * ((h - (tf1 / 10) - (tf2 / 10)) / Math.Cos((delta * 0.017453292519943295)))
-        area4 = (tw / 10) * ((h - (tf1 / 10) - (tf2 / 10)) / Math.Cos((delta * 0.017453292519943295)))
+        area3 = (tw / 10) * ((h - (tf1 / 10) - (tf2 / 10)) / Math.Cos(delta * (Math.PI / 180)))
+        area4 = (tw / 10) * ((h - (tf1 / 10) - (tf2 / 10)) / Math.Cos(delta * (Math.PI / 180)))
         area5 = (b3 * (tf2 / 10))
 
         sumaarea = area1 + area2 + area3 + area4 + area5
@@ -1441,9 +1441,9 @@ Public Class subrutinas_800
         Dim in5 As Double
 
         in1 = 2 * ((b1 * ((tf1 / 10) ^ 3)) / 12)
-        in2 = ((b2 + (2 * (((h - (tf1 / 10) - (tf2 / 10))) * Math.Tan(delta * 0.017453292519943295))) - (b1 - (tw / 10))) * ((te / 10) ^ 3)) / 12
-        in3 = (((tw / 10) * (((h - (tf1 / 10) - (tf2 / 10)) / Math.Cos((delta * 0.017453292519943295))) ^ 3)) / 12)
-        in4 = (((tw / 10) * (((h - (tf1 / 10) - (tf2 / 10)) / Math.Cos((delta * 0.017453292519943295))) ^ 3)) / 12)
+        in2 = ((b2 + (2 * (((h - (tf1 / 10) - (tf2 / 10))) * Math.Tan(delta * (Math.PI / 180)))) - (b1 - (tw / 10))) * ((te / 10) ^ 3)) / 12
+        in3 = (((tw / 10) * (((h - (tf1 / 10) - (tf2 / 10)) / Math.Cos(delta * (Math.PI / 180))) ^ 3)) / 12)
+        in4 = (((tw / 10) * (((h - (tf1 / 10) - (tf2 / 10)) / Math.Cos(delta * (Math.PI / 180))) ^ 3)) / 12)
         in5 = ((b3 * ((tf2 / 10) ^ 3)) / 12)
 
         iy = in1 + in2 + in3 + in4 + in5 + inert1
@@ -1465,11 +1465,11 @@ Public Class subrutinas_800
 
         'momentos de inercia parciales
 
-        md1 = Math.Abs((b2 / 2) + ((h - (tf1 / 10) - (tf2 / 10)) * Math.Tan(delta * 0.017453292519943295)) + ((tw / 10) / 2))
+        md1 = Math.Abs((b2 / 2) + ((h - (tf1 / 10) - (tf2 / 10)) * Math.Tan(delta * (Math.PI / 180))) + ((tw / 10) / 2))
         ' For iz, the flange pieces and the webs get transfer terms. The web offset uses half the
         ' spread, 0.5·hw·tan(delta). The plates are centred and get none.
-        md3 = Math.Abs((b2 / 2) + (((0.5 * (h - (tf1 / 10) - (tf2 / 10))) * Math.Tan(delta * 0.017453292519943295))) + ((tw / 10) / 2))
-        md4 = Math.Abs((b2 / 2) + (((0.5 * (h - (tf1 / 10) - (tf2 / 10))) * Math.Tan(delta * 0.017453292519943295))) + ((tw / 10) / 2))
+        md3 = Math.Abs((b2 / 2) + (((0.5 * (h - (tf1 / 10) - (tf2 / 10))) * Math.Tan(delta * (Math.PI / 180)))) + ((tw / 10) / 2))
+        md4 = Math.Abs((b2 / 2) + (((0.5 * (h - (tf1 / 10) - (tf2 / 10))) * Math.Tan(delta * (Math.PI / 180)))) + ((tw / 10) / 2))
 
 
         iig1 = area1 * (md1 ^ 2)
@@ -1483,9 +1483,9 @@ Public Class subrutinas_800
         Dim izp1, izp2, izp3, izp4, izp5 As Double
 
         izp1 = 2 * ((tf1 / 10) * (b1 ^ 3) / 12)
-        izp2 = ((te / 10) * ((b2 + (2 * (((h - (tf1 / 10) - (tf2 / 10))) * Math.Tan(delta * 0.017453292519943295))) - (b1 - (tw / 10))) ^ 3) / 12)
-        izp3 = (((h - (tf1 / 10) - (tf2 / 10)) / Math.Cos(delta * 0.017453292519943295)) * ((tw / 10) ^ 3) / 12)
-        izp4 = (((h - (tf1 / 10) - (tf2 / 10)) / Math.Cos(delta * 0.017453292519943295)) * ((tw / 10) ^ 3) / 12)
+        izp2 = ((te / 10) * ((b2 + (2 * (((h - (tf1 / 10) - (tf2 / 10))) * Math.Tan(delta * (Math.PI / 180)))) - (b1 - (tw / 10))) ^ 3) / 12)
+        izp3 = (((h - (tf1 / 10) - (tf2 / 10)) / Math.Cos(delta * (Math.PI / 180))) * ((tw / 10) ^ 3) / 12)
+        izp4 = (((h - (tf1 / 10) - (tf2 / 10)) / Math.Cos(delta * (Math.PI / 180))) * ((tw / 10) ^ 3) / 12)
         izp5 = ((tf2 / 10) * (b3 ^ 3) / 12)
 
         iz = izp1 + izp2 + izp3 + izp4 + izp5 + inert1
@@ -1496,10 +1496,10 @@ Public Class subrutinas_800
 
         'modulo elastico de la seccion trasnversal
 
-        If (b2 + (2 * ((h - (tf1 / 10) - (tf2 / 10)) * Math.Tan(delta * 0.017453292519943295))) - (b1 - (tw / 10))) + (2 * b1) > b3 Then
+        If (b2 + (2 * ((h - (tf1 / 10) - (tf2 / 10)) * Math.Tan(delta * (Math.PI / 180)))) - (b1 - (tw / 10))) + (2 * b1) > b3 Then
             ' The extreme fibre in z is half the larger of the top width (plate plus both flange
             ' pieces) and b3.
-            sz = iz / Math.Abs(((b2 + (2 * ((h - (tf1 / 10) - (tf2 / 10)) * Math.Tan(delta * 0.017453292519943295))) - (b1 - (tw / 10))) + (2 * b1)) / 2)
+            sz = iz / Math.Abs(((b2 + (2 * ((h - (tf1 / 10) - (tf2 / 10)) * Math.Tan(delta * (Math.PI / 180)))) - (b1 - (tw / 10))) + (2 * b1)) / 2)
         Else
             sz = iz / Math.Abs(b3 / 2)
         End If
@@ -1515,7 +1515,7 @@ Public Class subrutinas_800
             ' This is the area enclosed by the cell: a trapezoid with top width b2 +
             ' 2·hw·tan(delta), bottom width b2 and height hw = h - tf1/10 - tf2/10. Example: b2 =
             ' 20, hw = 30, delta = 10 gives a top width of about 30.58 and an area of about 758.7.
-            areamedia = (b2 + (2 * (h - (tf1 / 10) - (tf2 / 10))) * Math.Tan(delta * 0.017453292519943295))
+            areamedia = (b2 + (2 * (h - (tf1 / 10) - (tf2 / 10))) * Math.Tan(delta * (Math.PI / 180)))
 
             areamedia = areamedia + (b2)
 
@@ -1525,15 +1525,15 @@ Public Class subrutinas_800
             ' This is the Bredt sum of length over thickness. Each inclined web contributes
             ' hw/cos(delta) over tw/10, the bottom plate b2 over tf2/10, and the top plate its
             ' width over te/10. The line below then forms J = 4·A²/sum.
-            jtor = 2 * ((h - (tf1 / 10) - (tf2 / 10)) / Math.Cos((delta * 0.017453292519943295)) / ((tw / 10)))
+            jtor = 2 * ((h - (tf1 / 10) - (tf2 / 10)) / Math.Cos(delta * (Math.PI / 180)) / ((tw / 10)))
             jtor = jtor + (b2 / (tf2 / 10))
-            jtor = jtor + ((b2 + (2 * ((h - (tf1 / 10) - (tf2 / 10))) * Math.Tan(delta * 0.017453292519943295))) / (te / 10))
+            jtor = jtor + ((b2 + (2 * ((h - (tf1 / 10) - (tf2 / 10))) * Math.Tan(delta * (Math.PI / 180)))) / (te / 10))
 
             jtor = (4 * areamedia ^ 2) / jtor
 
         Else
 
-            jtor = 2 * b1 * (tf1 / 10) ^ 3 + b3 * (tf2 / 10) ^ 3 + 2 * ((h - (tf1 / 10) - (tf2 / 10)) / Math.Cos((delta * 0.017453292519943295))) * (tw / 10) ^ 3
+            jtor = 2 * b1 * (tf1 / 10) ^ 3 + b3 * (tf2 / 10) ^ 3 + 2 * ((h - (tf1 / 10) - (tf2 / 10)) / Math.Cos(delta * (Math.PI / 180))) * (tw / 10) ^ 3
             jtor = jtor / 3
 
         End If
@@ -1541,15 +1541,15 @@ Public Class subrutinas_800
 
         'area efectiva de corte
 
-        ay = (2 * b1 * (tf1 / 10)) + (b3 * (tf2 / 10)) + ((te / 10) * (b2 + (2 * (((h - (tf1 / 10) - (tf2 / 10))) * Math.Tan(delta * 0.017453292519943295))) - (b1 - (tw / 10))))
-        az = ((h - (tf1 / 10) - (tf2 / 10)) / Math.Cos(delta * 0.017453292519943295)) * ((tw / 10)) * 2
+        ay = (2 * b1 * (tf1 / 10)) + (b3 * (tf2 / 10)) + ((te / 10) * (b2 + (2 * (((h - (tf1 / 10) - (tf2 / 10))) * Math.Tan(delta * (Math.PI / 180)))) - (b1 - (tw / 10))))
+        az = ((h - (tf1 / 10) - (tf2 / 10)) / Math.Cos(delta * (Math.PI / 180))) * ((tw / 10)) * 2
 
         'Centros de corte:
         yct = iy / syu
         ' These return the fibre distances |h - ycg| and |ycg| from syu and syl.
         ycb = iy / syl
 
-        zct = ((b2 + (2 * ((h - (tf1 / 10) - (tf2 / 10)) * Math.Tan(delta * 0.017453292519943295))) - (b1 - (tw / 10))) + (2 * b1)) / 2
+        zct = ((b2 + (2 * ((h - (tf1 / 10) - (tf2 / 10)) * Math.Tan(delta * (Math.PI / 180)))) - (b1 - (tw / 10))) + (2 * b1)) / 2
         zcb = b3 / 2
 
         'Factores de forma para la flexion no uniforme:
@@ -1616,10 +1616,10 @@ Public Class subrutinas_800
 
         'Coeficientes de empuje para suelo y relleno 
 
-        angulophi = angulophi * 0.017453292519943295
-        delta = delta * 0.017453292519943295
-        teta = teta * 0.017453292519943295
-        beta = beta * 0.017453292519943295
+        angulophi = angulophi * (Math.PI / 180)
+        delta = delta * (Math.PI / 180)
+        teta = teta * (Math.PI / 180)
+        beta = beta * (Math.PI / 180)
 
         'Coeficiente de empuje activo
 
@@ -1817,10 +1817,10 @@ Public Class subrutinas_800
         Dim sw As Integer
 
 
-        angulophi = angulophi * 0.017453292519943295
-        delta = delta * 0.017453292519943295
-        teta = teta * 0.017453292519943295
-        beta = beta * 0.017453292519943295
+        angulophi = angulophi * (Math.PI / 180)
+        delta = delta * (Math.PI / 180)
+        teta = teta * (Math.PI / 180)
+        beta = beta * (Math.PI / 180)
 
         'Coeficientes de empuje para suelo y relleno 
 
@@ -2101,10 +2101,10 @@ Public Class subrutinas_800
 
         'Coeficientes de empuje para suelo y relleno 
 
-        angulophi = angulophi * 0.017453292519943295
-        delta = delta * 0.017453292519943295
-        teta = teta * 0.017453292519943295
-        beta = beta * 0.017453292519943295
+        angulophi = angulophi * (Math.PI / 180)
+        delta = delta * (Math.PI / 180)
+        teta = teta * (Math.PI / 180)
+        beta = beta * (Math.PI / 180)
 
         If (surcharge = 1) Then
 
@@ -2116,14 +2116,14 @@ Public Class subrutinas_800
         Else
 
             z1 = (x1 * Math.Tan(angulophi) - x1 * Math.Sin(delta))
-            z2 = (x2 * Math.Tan(0.7853981633974483 + (angulophi / 2)) - x2 * Math.Sin(delta))
+            z2 = (x2 * Math.Tan((Math.PI / 4) + (angulophi / 2)) - x2 * Math.Sin(delta))
             z2 = z2 - (x1 * Math.Tan(angulophi) - x1 * Math.Sin(delta))
 
             ' Coefficients validated 25-02-2002
-            p2 = p * (x2 - x1) * Math.Cos(beta) * Math.Sin(0.7853981633974483 - (angulophi / 2) + teta + delta)
+            p2 = p * (x2 - x1) * Math.Cos(beta) * Math.Sin((Math.PI / 4) - (angulophi / 2) + teta + delta)
             ' p2 is the strip resultant spread evenly over z2, so rp3 = p2·z2 recovers it. z2 = 0
             ' divides by zero.
-            p2 = p2 / (2 * z2 * Math.Cos(0.7853981633974483 - (angulophi / 2) - beta - delta))
+            p2 = p2 / (2 * z2 * Math.Cos((Math.PI / 4) - (angulophi / 2) - beta - delta))
 
         End If
 

@@ -1687,15 +1687,15 @@ error_write:
                         Continue For
                     Else
                         If inc = 1 Then
-                            datafx.Add(CStr(strng_2805))
+                            datafx.Add(strng_2805)
                         ElseIf inc = 2 Then
-                            datafy.Add(CStr(strng_2805))
+                            datafy.Add(strng_2805)
                         ElseIf inc = 3 Then
-                            datafz.Add(CStr(strng_2805))
+                            datafz.Add(strng_2805)
                         ElseIf inc = 4 Then
-                            datax.Add(CStr(strng_2805))
+                            datax.Add(strng_2805)
                         Else
-                            pval_805.Add(CStr(strng_2805))
+                            pval_805.Add(strng_2805)
                         End If
                     End If
                 Else                                                                                                ' multiplica el dato
@@ -1705,15 +1705,15 @@ error_write:
                     multi = Convert.ToInt32(cadena)
                     For inc3 = 1 To multi
                         If inc = 1 Then
-                            datafx.Add(CStr(strng_2805))
+                            datafx.Add(strng_2805)
                         ElseIf inc = 2 Then
-                            datafy.Add(CStr(strng_2805))
+                            datafy.Add(strng_2805)
                         ElseIf inc = 3 Then
-                            datafz.Add(CStr(strng_2805))
+                            datafz.Add(strng_2805)
                         ElseIf inc = 4 Then
-                            datax.Add(CStr(strng_2805))
+                            datax.Add(strng_2805)
                         Else
-                            pval_805.Add(CStr(strng_2805))
+                            pval_805.Add(strng_2805)
                         End If
                     Next
                 End If

@@ -222,10 +222,7 @@ Namespace C1.Win.C1Chart
 
     Public Class ChartData
 
-        Private ReadOnly chart As C1Chart
-
         Friend Sub New(chart As C1Chart)
-            Me.chart = chart
             SeriesList = New ChartDataSeriesCollection(chart)
         End Sub
 

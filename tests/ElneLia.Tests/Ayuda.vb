@@ -46,8 +46,8 @@ Public Module Ayuda
     End Function
 
     ''' <summary>Clicks a row of a grid as the user does, mouse down and click.</summary>
-    Public Sub Pulsar(grid As Control, fila As Integer)
-        Dim y As Integer = fila * 19 + 5
+    Public Sub Pulsar(grid As C1.Win.C1FlexGrid.C1FlexGrid, fila As Integer)
+        Dim y As Integer = fila * grid.Rows.DefaultSize + 5
         For Each paso In {("OnMouseDown", CObj(New MouseEventArgs(MouseButtons.Left, 1, 40, y, 0))), ("OnClick", CObj(EventArgs.Empty))}
             grid.GetType.GetMethod(paso.Item1, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {paso.Item2})
         Next

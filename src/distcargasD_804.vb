@@ -727,6 +727,7 @@ Public Class distcargasD_804
     ''' Copies the whole results text, including the calculation note, to the clipboard.
     ''' </summary>
     Private Sub RibbonButton3_Click(sender As System.Object, e As System.EventArgs) Handles RibbonButton3.Click
+        txtres_804.DeselectAll()
         txtres_804.Select(0, txtres_804.TextLength)
         txtres_804.Copy()
     End Sub

@@ -1886,6 +1886,7 @@ salir:
     ''' Copies the whole note, formatting included, to the clipboard.
     ''' </summary>
     Private Sub RibbonButton3_Click(sender As System.Object, e As System.EventArgs) Handles RibbonButton3.Click
+        txtres_803.DeselectAll()
         txtres_803.Select(0, txtres_803.TextLength)
         txtres_803.Copy()
     End Sub

@@ -1582,8 +1582,9 @@ datawrong:
     End Sub
 
     Private Sub RibbonButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RibbonButton3.Click
-        ' Selecting all text first makes Copy place the whole results note on the clipboard. The
-        ' text stays selected afterwards.
+        ' Clearing the caret that a click in the note left, then selecting all text, makes Copy
+        ' place the whole results note on the clipboard. The text stays selected afterwards.
+        txtres_801.DeselectAll()
         txtres_801.Select(0, txtres_801.TextLength)
         txtres_801.Copy()
     End Sub

@@ -54,6 +54,15 @@ Public Class DistcargasTests
         Clipboard.Clear()
         herramienta.RibbonButton3.PerformClick()
         Assert.Equal(herramienta.txtres_804.Text, Clipboard.GetText)
+
+        ' On the Results tab a press in the note puts the caret there; the next Copy still takes it all.
+        herramienta.tabdatos_804.SelectedIndex = 1
+        For Each paso In {"OnMouseDown", "OnMouseUp"}
+            herramienta.txtres_804.GetType.GetMethod(paso, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(herramienta.txtres_804, {New MouseEventArgs(MouseButtons.Left, 1, 20, 5, 0)})
+        Next
+        Clipboard.Clear()
+        herramienta.RibbonButton3.PerformClick()
+        Assert.Equal(herramienta.txtres_804.Text, Clipboard.GetText)
     End Sub
 
     <Fact>
